@@ -620,7 +620,6 @@ Partial Class MainMenu
         Me.btnLoad.TabIndex = 30
         Me.btnLoad.Text = "Load to File"
         Me.btnLoad.UseVisualStyleBackColor = True
-        Me.btnLoad.Visible = False
         '
         'Button3
         '
@@ -630,7 +629,6 @@ Partial Class MainMenu
         Me.Button3.TabIndex = 31
         Me.Button3.Text = "Load to Result"
         Me.Button3.UseVisualStyleBackColor = True
-        Me.Button3.Visible = False
         '
         'MainMenu
         '

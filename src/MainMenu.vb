@@ -332,7 +332,7 @@ Public Class MainMenu
         Dim sr As StreamReader
         Dim quranSurah, totalWords As Integer
         Dim currentLetter As String = ""
-        totalWords = 1
+        totalWords = 0
         Dim surahWords As Integer = 1
 
         If (showResult = True) Then
@@ -358,12 +358,13 @@ Public Class MainMenu
                         currentLetter = line.Substring(i, 1)
 
                         If (currentLetter = " ") Then
-                            totalWords += 1
                             surahWords += 1
                         End If
 
                         i += 1
                     End While
+
+                    totalWords += surahWords
 
                     If showResult = True Then
                         writeResult(line, surahWords)
@@ -398,7 +399,7 @@ Public Class MainMenu
 
         Dim currentLetter As String = ""
         Dim totalWords, surahWords As Integer
-        totalWords = 1
+        totalWords = 0
         surahWords = 1
 
         If showResult = True Then
@@ -419,13 +420,14 @@ Public Class MainMenu
                     currentLetter = line.Substring(i, 1)
 
                     If (currentLetter = " ") Then
-                        totalWords += 1
                         surahWords += 1
 
                     End If
 
                     i += 1
                 End While
+
+                totalWords += surahWords
 
                 If showResult = True Then
                     writeResult(line, surahWords)
@@ -1321,7 +1323,7 @@ Public Class MainMenu
         RichTextBox1.Text = ""
         AnswerText.Text = ""
 
-        RichTextBox1.AppendText("Surah" & vbTab & "Verse" & vbTab & "Words" & vbTab & "Words Per Verse" & vbCr)
+        RichTextBox1.AppendText("Surah" & vbTab & "Verse" & vbTab & "Words" & vbTab & "Words Per Verse" & vbLf)
 
         Try
             Dim sr As New StreamReader(dataFileLocation)
@@ -1349,7 +1351,7 @@ Public Class MainMenu
                                             & vbTab & numberOfAyahs.ToString _
                                             & vbTab & surahWords.ToString _
                                             & vbTab & wordsPerVerse.ToString _
-                                            & vbCr)
+                                            & vbLf)
                 End If
 
             End While
@@ -1475,7 +1477,7 @@ Public Class MainMenu
             RichTextBox1.AppendText(AllWords.Items(starter).ToString & " | ")
             ' The stored value counts repeats only, so one is added for the first sighting.
             count = AllUniqueWordRepititions(starter) + 1
-            RichTextBox1.AppendText(count.ToString & vbCr)
+            RichTextBox1.AppendText(count.ToString & vbLf)
             starter += 1
         End While
 
@@ -1549,7 +1551,7 @@ Public Class MainMenu
 
             RichTextBox1.AppendText(AllWords.Items(starter).ToString & " | ")
             count = AllUniqueWordRepititions(starter) + 1
-            RichTextBox1.AppendText(count.ToString & vbCr)
+            RichTextBox1.AppendText(count.ToString & vbLf)
             starter += 1
         End While
 
@@ -1567,7 +1569,7 @@ Public Class MainMenu
         Dim lettersPerWord As Double = 0
         Dim text As String = ""
 
-        RichTextBox1.Text = "Ayah" & vbTab & "Words" & vbTab & "   Letters  Letters/Word" & vbCr
+        RichTextBox1.Text = "Ayah" & vbTab & "Words" & vbTab & "   Letters  Letters/Word" & vbLf
 
         While Not (sr.EndOfStream)
             currentline = sr.ReadLine
@@ -1584,7 +1586,7 @@ Public Class MainMenu
                 & vbTab & totalLetters.ToString _
                 & vbTab & lettersPerWord.ToString
 
-            RichTextBox1.AppendText(text & vbCr)
+            RichTextBox1.AppendText(text & vbLf)
         End While
 
     End Sub
@@ -1597,6 +1599,7 @@ Public Class MainMenu
     Sub findAllWordsForAllRefrencesEnglish()
 
         AllWords.Items.Clear()
+        AllTrans.Items.Clear()
         RichTextBox1.Text = ""
 
         Dim currentLine As String = ""
@@ -1656,6 +1659,7 @@ Public Class MainMenu
     ''' </summary>
     Sub findAllWordsForAllRefrencesArabic()
         AllWords.Items.Clear()
+        AllVerses.Items.Clear()
 
         RichTextBox1.Text = ""
         Dim currentLine As String = ""
@@ -1724,7 +1728,7 @@ Public Class MainMenu
         nextW = nextWord()
 
         RichTextBox1.Text &= prevWord
-        RichTextBox1.Text &= " | " & Form1.WebBrowser1.Document.GetElementById("result_box").InnerText & vbCr
+        RichTextBox1.Text &= " | " & Form1.WebBrowser1.Document.GetElementById("result_box").InnerText & vbLf
 
         Form1.WebBrowser1.Document.GetElementById("text").InnerText = nextW
         Form1.WebBrowser1.Document.GetElementById("gt-submit").InvokeMember("click")
@@ -2374,6 +2378,7 @@ Public Class MainMenu
 
         preAdd1 = startReplacement & currentWord
         preAdd2 = startReplacement2 & currentWord
+        wordIndex = -1
 
         If (wLength > 2) Then
             If currentWord.Substring(0, 2) = startReplacement Then
@@ -2420,19 +2425,19 @@ Public Class MainMenu
     ''' </summary>
     Sub writeResult(ByVal arabicText As String, Optional ByVal result As String = "", Optional ByVal wordByWord As Boolean = False)
 
-        RichTextBox1.AppendText(vbCr & vbCr & arabicText & vbCr)
+        RichTextBox1.AppendText(vbLf & vbLf & arabicText & vbLf)
         If wordByWord Then
-            RichTextBox1.AppendText(getWordByWordTranslation(arabicText) & vbCr)
+            RichTextBox1.AppendText(getWordByWordTranslation(arabicText) & vbLf)
         Else
             If translateBox.Checked Then
-                RichTextBox1.AppendText(getTranslation(arabicText) & vbCr)
+                RichTextBox1.AppendText(getTranslation(arabicText) & vbLf)
             End If
         End If
 
         If result <> "" Then
-            RichTextBox1.AppendText("Result = [" & result & "] " + "---------------------------------------------------------------------------" & vbCr)
+            RichTextBox1.AppendText("Result = [" & result & "] " + "---------------------------------------------------------------------------" & vbLf)
         Else
-            RichTextBox1.AppendText("---------------------------------------------------------------------------" & vbCr)
+            RichTextBox1.AppendText("---------------------------------------------------------------------------" & vbLf)
         End If
 
     End Sub
@@ -2457,9 +2462,8 @@ Public Class MainMenu
 
         Dim words As Integer = 0
         Dim stringToBold As String = "a"
-        ' The bold font is built once from the current selection's font and reused for every
-        ' match.
-        Dim oldFont As Font = New Font(RichTextBox1.SelectionFont, FontStyle.Bold)
+        ' The bold font is built once from the result box's font and reused for every match.
+        Dim oldFont As Font = New Font(RichTextBox1.Font, FontStyle.Bold)
         words = 0
 
         Dim found As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(RichTextBox1.Text, theRegex)
@@ -2565,7 +2569,7 @@ Public Class MainMenu
 
         For Each word In AllWords.Items
             Dim verse As String = AllVerses.Items(tester)
-            RichTextBox1.AppendText(verse + vbCr)
+            RichTextBox1.AppendText(verse + vbLf)
             tester += 1
         Next
     End Sub

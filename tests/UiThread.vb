@@ -28,7 +28,7 @@ Friend Module UiThread
 
     ''' <summary>
     ''' Runs the steps on the program's thread, after putting the window back as Clear leaves it,
-    ''' on the shipped Data folder.
+    ''' with Or chosen, on the shipped Data folder.
     ''' </summary>
     Sub OnUi(steps As Action(Of My.MyProject.MyForms))
 
@@ -37,6 +37,7 @@ Friend Module UiThread
                           forms.ConfigForm.ConfigPath.Text = Application.StartupPath & "\Data\"
                           forms.MainMenu.clearform()
                           forms.MainMenu.resetConfig()
+                          forms.MainMenu.OrRadio.Checked = True
                           steps(forms)
                       End Sub))
 
