@@ -123,6 +123,7 @@ Public Class WindowTests
                  Assert.False(f.Transliteration.Visible)
                  Assert.Equal("رحم", f.MainMenu.SearchWordText.Text)
                  f.MainMenu.RootTransliterationBtn.PerformClick()
+                 Assert.True(f.Transliteration.Visible)
                  f.Transliteration.UseTextBtn.PerformClick()
                  Assert.Equal("رحم", f.MainMenu.SearchRootText.Text)
              End Sub)
