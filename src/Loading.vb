@@ -10,7 +10,6 @@ Public Class Loading
 
         Me.Show()
         Application.DoEvents()
-        Me.Refresh()
 
     End Sub
 

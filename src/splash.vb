@@ -11,7 +11,6 @@ Public Class splash
 
         Me.Show()
         Application.DoEvents()
-        Me.Refresh()
 
     End Sub
 
