@@ -28,7 +28,7 @@ Public Class MainMenu
     Public AllUniqueWordRepititions(17900) As Integer
     ''' <summary>
     ''' Position in AllWords of the word last sent to the browser page by the dictionary-building
-    ''' chain.
+    ''' chain, or -1 before the first.
     ''' </summary>
     Public index As Integer = 0
     ''' <summary>
@@ -298,6 +298,7 @@ Public Class MainMenu
                 SurahName.Text = sr.ReadLine
                 count += 1
             End While
+            sr.Close()
 
         Catch ex As Exception
             SurahName.Text = "Al-Fatihah (The Opening)"
@@ -1377,6 +1378,7 @@ Public Class MainMenu
         ReDim AllUniqueWordRepititions(17900)
 
         AllWords.Items.Clear()
+        index = -1
 
         RichTextBox1.Text = ""
         Dim currentLine As String = ""
@@ -1433,6 +1435,7 @@ Public Class MainMenu
             End If
 
         End While
+        sr.Close()
 
     End Sub
 
@@ -1467,6 +1470,7 @@ Public Class MainMenu
             Next
 
         End While
+        sr.Close()
 
         starter = 0
         Dim totalWords As Integer = AllWords.Items.Count
@@ -1542,6 +1546,7 @@ Public Class MainMenu
             End If
 
         End While
+        sr.Close()
 
         starter = 0
         Dim totalWords As Integer = AllWords.Items.Count
@@ -1588,6 +1593,7 @@ Public Class MainMenu
 
             RichTextBox1.AppendText(text & vbLf)
         End While
+        sr.Close()
 
     End Sub
 
@@ -1650,6 +1656,7 @@ Public Class MainMenu
             Next
 
         End While
+        sr.Close()
 
     End Sub
 
@@ -1704,6 +1711,7 @@ Public Class MainMenu
             Next
 
         End While
+        sr.Close()
 
     End Sub
 
@@ -1770,15 +1778,16 @@ Public Class MainMenu
             While Not (sr.EndOfStream)
                 line = sr.ReadLine
 
-                ' A line without "|" makes IndexOf return -1 and Substring throw. The empty
-                ' handler then ends loading at that line, and the entries already added are kept.
+                ' A line without "|" makes IndexOf return -1 and Substring throw. The handler
+                ' then reports it and ends loading at that line, and the entries already added are
+                ' kept.
                 AllWords.Items.Add(line.Substring(0, line.IndexOf("|") - 1))
                 AllTrans.Items.Add(line.Substring(line.IndexOf("|") + 2))
 
             End While
             sr.Close()
         Catch ex As Exception
-
+            MsgBox("ERROR 9: " & ex.Message)
         End Try
 
     End Sub
@@ -1910,7 +1919,11 @@ Public Class MainMenu
             letter = searchWords.Substring(readingPoint, 1)
 
             If (letter = " ") Then
-                regx &= "\b" & searchWords.Substring(startPoint, wordWonStep).Trim & "\b|"
+                ' A leading, doubled or trailing space gives an empty word, which is left out: an
+                ' empty alternative would match every verse.
+                If searchWords.Substring(startPoint, wordWonStep).Trim <> "" Then
+                    regx &= "\b" & searchWords.Substring(startPoint, wordWonStep).Trim & "\b|"
+                End If
                 startPoint = readingPoint
                 wordWonStep = 0
             End If
@@ -1919,7 +1932,11 @@ Public Class MainMenu
         End While
 
         If wordLetters > 1 Then
-            regx &= searchWords.Substring(startPoint, wordWonStep + 1).Trim & "\b"
+            If searchWords.Substring(startPoint, wordWonStep + 1).Trim <> "" Then
+                regx &= searchWords.Substring(startPoint, wordWonStep + 1).Trim & "\b"
+            Else
+                regx = regx.TrimEnd("|"c)
+            End If
         End If
 
         Return regx
@@ -2466,7 +2483,14 @@ Public Class MainMenu
         Dim oldFont As Font = New Font(RichTextBox1.Font, FontStyle.Bold)
         words = 0
 
-        Dim found As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(RichTextBox1.Text, theRegex)
+        Dim found As System.Text.RegularExpressions.Match
+        ' Typed text goes into the pattern unescaped, so one that does not parse, such as an
+        ' unbalanced bracket, highlights nothing instead of escaping the click handler.
+        Try
+            found = System.Text.RegularExpressions.Regex.Match(RichTextBox1.Text, theRegex)
+        Catch ex As ArgumentException
+            Exit Sub
+        End Try
         stringToBold = found.Value
 
         While stringToBold <> ""

@@ -17,6 +17,7 @@ Public Class RuleTests
         OnUi(Sub(f)
                  Assert.Equal("\bthe\b|book\b", f.MainMenu.createRegex("the book"))
                  Assert.Equal("\bgod\b|\bof\b|mankind\b", f.MainMenu.createRegex("god of mankind"))
+                 Assert.Equal({"\bقل\b", "\bthe\b|book\b"}, {f.MainMenu.createRegex("قل "), f.MainMenu.createRegex(" the  book")})
              End Sub)
     End Sub
 

@@ -61,6 +61,9 @@ Public Class SearchTests
                  m.AddListBtn.PerformClick()
                  m.listTotalSearchBtn.PerformClick()
                  Assert.Equal("Found: 2", m.AnswerText.Text)
+                 m.SearchWordText.Text = "("
+                 m.listTotalSearchBtn.PerformClick()
+                 Assert.Equal("Found: 2", m.AnswerText.Text)
              End Sub)
     End Sub
 
