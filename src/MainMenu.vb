@@ -115,7 +115,7 @@ Public Class MainMenu
         Loading.load_end()
 
     End Sub
-    Private Sub wordSearchBtn_Click(sender As Object, e As EventArgs) Handles wordSurahSearchBtn.Click
+    Private Sub wordSurahSearchBtn_Click(sender As Object, e As EventArgs) Handles wordSurahSearchBtn.Click
 
         Loading.load_start()
         getSurahSearch(True)
@@ -123,7 +123,7 @@ Public Class MainMenu
 
     End Sub
 
-    Private Sub wordTotalSearchButton_Click(sender As Object, e As EventArgs) Handles wordTotalSearchBtn.Click
+    Private Sub wordTotalSearchBtn_Click(sender As Object, e As EventArgs) Handles wordTotalSearchBtn.Click
 
         Loading.load_start()
         getTotalSearch(True)
@@ -191,7 +191,7 @@ Public Class MainMenu
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles ArabicTransliterationBtn.Click
+    Private Sub ArabicTransliterationBtn_Click(sender As Object, e As EventArgs) Handles ArabicTransliterationBtn.Click
 
         Transliteration.Visible = True
         Transliteration.whichSearch = "Arabic Search"
