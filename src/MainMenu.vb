@@ -1035,8 +1035,8 @@ Public Class MainMenu
 
         Dim root As String = SearchRootText.Text
         Dim surahWords As String = ""
-        Dim totalWords, surahWordsC As Integer
-        surahWordsC = 0
+        Dim totalWords, readingPoint As Integer
+        readingPoint = 0
         totalWords = 0
         Dim c As String = ""
         Dim currentword As String = ""
@@ -1061,10 +1061,10 @@ Public Class MainMenu
 
                 If quranSurah = SearchSurahNumber.Value Then
 
-                    surahWordsC = 0
+                    readingPoint = 0
 
-                    While surahWordsC < currentLine.Length
-                        c = currentLine.Substring(surahWordsC, 1)
+                    While readingPoint < currentLine.Length
+                        c = currentLine.Substring(readingPoint, 1)
 
                         If (System.Text.RegularExpressions.Regex.IsMatch(c, "[\|\d ]")) Then
                             currentword = currentword.Trim
@@ -1095,7 +1095,7 @@ Public Class MainMenu
                             currentword += c
                         End If
 
-                        surahWordsC += 1
+                        readingPoint += 1
                     End While
 
                     ' The last word of a verse has no separator after it, so it is checked here
@@ -1160,8 +1160,8 @@ Public Class MainMenu
 
         Dim root As String = SearchRootText.Text
         Dim surahWords As String = ""
-        Dim totalWords, surahWordsC As Integer
-        surahWordsC = 0
+        Dim totalWords, readingPoint As Integer
+        readingPoint = 0
         totalWords = 0
         Dim c As String = ""
         Dim currentword As String = ""
@@ -1183,10 +1183,10 @@ Public Class MainMenu
             While Not (ar.EndOfStream)
                 currentLine = ar.ReadLine
                 Dim quranSurah As Integer = getSurahNumber(currentLine)
-                surahWordsC = 0
+                readingPoint = 0
 
-                While surahWordsC < currentLine.Length
-                    c = currentLine.Substring(surahWordsC, 1)
+                While readingPoint < currentLine.Length
+                    c = currentLine.Substring(readingPoint, 1)
 
                     If (System.Text.RegularExpressions.Regex.IsMatch(c, "[\|\d ]")) Then
                         currentword = currentword.Trim
@@ -1213,7 +1213,7 @@ Public Class MainMenu
                         currentword += c
                     End If
 
-                    surahWordsC += 1
+                    readingPoint += 1
                 End While
 
                 result1 = checkRoot(currentword, root)
@@ -1955,7 +1955,7 @@ Public Class MainMenu
         End If
 
         Dim loops As Integer = 1
-        Dim totalWords As Integer
+        Dim wordLength As Integer
 
         Dim preAdd1 As String = ""
         Dim preAdd2 As String = ""
@@ -1996,17 +1996,17 @@ Public Class MainMenu
 
             Return True
         Else
-            totalWords = word.Length
+            wordLength = word.Length
 
             ' This means a length of at least 3, so stripping the two-letter prefix still leaves
             ' text.
-            If totalWords > loops + 1 Then
+            If wordLength > loops + 1 Then
                 Dim currentPrefix As String = word.Substring(0, 2)
 
                 If currentPrefix = startReplacement Then
 
-                    If (AllWords.Items.Contains(word.Substring(2, totalWords - 2)) = True) Then
-                        indexPos = AllWords.Items.IndexOf(word.Substring(2, totalWords - 2))
+                    If (AllWords.Items.Contains(word.Substring(2, wordLength - 2)) = True) Then
+                        indexPos = AllWords.Items.IndexOf(word.Substring(2, wordLength - 2))
 
                         repeatatTimes = AllUniqueWordRepititions(indexPos)
                         repeatatTimes += 1
@@ -2020,8 +2020,8 @@ Public Class MainMenu
 
                 If currentPrefix = startReplacement2 Then
 
-                    If (AllWords.Items.Contains(word.Substring(1, totalWords - 1)) = True) Then
-                        indexPos = AllWords.Items.IndexOf(word.Substring(1, totalWords - 1))
+                    If (AllWords.Items.Contains(word.Substring(1, wordLength - 1)) = True) Then
+                        indexPos = AllWords.Items.IndexOf(word.Substring(1, wordLength - 1))
 
                         repeatatTimes = AllUniqueWordRepititions(indexPos)
                         repeatatTimes += 1
@@ -2068,11 +2068,11 @@ Public Class MainMenu
             Return AllWords.Items.IndexOf(preAdd2)
 
         Else
-            Dim totalWords As Integer = word.Length
+            Dim wordLength As Integer = word.Length
 
-            If totalWords > 2 Then
+            If wordLength > 2 Then
 
-                Dim miniWord As String = word.Substring(2, totalWords - 2)
+                Dim miniWord As String = word.Substring(2, wordLength - 2)
                 Dim prefix As String = word.Substring(0, 2)
 
                 If prefix = startReplacement Then
@@ -2082,7 +2082,7 @@ Public Class MainMenu
                     End If
                 End If
 
-                miniWord = word.Substring(1, totalWords - 1)
+                miniWord = word.Substring(1, wordLength - 1)
                 prefix = word.Substring(0, 1)
 
                 If prefix = startReplacement2 Then
@@ -2480,7 +2480,7 @@ Public Class MainMenu
         Dim words As Integer = 0
         Dim stringToBold As String = "a"
         ' The bold font is built once from the result box's font and reused for every match.
-        Dim oldFont As Font = New Font(RichTextBox1.Font, FontStyle.Bold)
+        Dim boldFont As Font = New Font(RichTextBox1.Font, FontStyle.Bold)
         words = 0
 
         Dim found As System.Text.RegularExpressions.Match
@@ -2498,7 +2498,7 @@ Public Class MainMenu
 
             words = found.Index
             RichTextBox1.Select(words, stringToBold.Length)
-            RichTextBox1.SelectionFont = oldFont
+            RichTextBox1.SelectionFont = boldFont
 
             If colorGiven = 0 Then
                 RichTextBox1.SelectionColor = Color.Orange
