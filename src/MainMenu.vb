@@ -218,9 +218,7 @@ Public Class MainMenu
     ''' </summary>
     Private Sub AddListBtn_Click_1(sender As Object, e As EventArgs) Handles AddListBtn.Click
 
-        Dim formattedTextBox As String = SynBox.Text
-
-        If (Not SynBox.Items.Contains(formattedTextBox)) Then
+        If (Not SynBox.Items.Contains(SynBox.Text)) Then
             SynBox.Items.Add(SynBox.Text)
 
         Else
@@ -670,7 +668,7 @@ Public Class MainMenu
                     ' VB's And does not short-circuit, so IsMatch runs even on an empty pattern,
                     ' which matches every line. The text check on the right keeps such matches
                     ' out.
-                    If System.Text.RegularExpressions.Regex.IsMatch(currentLine, wordPhrase) And SearchWordText.Text.ToString <> "" Then
+                    If System.Text.RegularExpressions.Regex.IsMatch(currentLine, wordPhrase) And SearchWordText.Text <> "" Then
 
                         'When clicking word
                         If Not AndRadio.Checked Then
@@ -794,7 +792,7 @@ Public Class MainMenu
                 currentLine = ar.ReadLine
                 Dim quranSurah As Integer = getSurahNumber(currentLine)
 
-                If System.Text.RegularExpressions.Regex.IsMatch(currentLine, wordPhrase) And SearchWordText.Text.ToString <> "" Then
+                If System.Text.RegularExpressions.Regex.IsMatch(currentLine, wordPhrase) And SearchWordText.Text <> "" Then
 
                     'When clicking word
                     If Not AndRadio.Checked Then
@@ -888,7 +886,7 @@ Public Class MainMenu
                 If quranSurah = SearchSurahNumber.Value Then
 
 
-                    If currentLine.Contains(SearchWordText.Text.ToString) And SearchWordText.Text.ToString <> "" Then
+                    If currentLine.Contains(SearchWordText.Text) And SearchWordText.Text <> "" Then
 
                         If Not AndRadio.Checked Then
                             total += 1
@@ -902,7 +900,6 @@ Public Class MainMenu
                                 If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
 
                                     total += 1
-                                    Dim match As String = System.Text.RegularExpressions.Regex.Match(oldText, phrase).Value
                                     writeResult(currentLine)
                                 End If
                             Else
@@ -937,7 +934,7 @@ Public Class MainMenu
         End Try
 
         boldAllFoundLetters(phrase, 0)
-        boldAllFoundLetters(SearchWordText.Text.ToString, 1)
+        boldAllFoundLetters(SearchWordText.Text, 1)
     End Sub
 
     ''' <summary>
@@ -972,7 +969,7 @@ Public Class MainMenu
                 currentLine = ar.ReadLine
                 quranSurah = getSurahNumber(currentLine)
 
-                If currentLine.Contains(SearchWordText.Text.ToString) And SearchWordText.Text.ToString <> "" Then
+                If currentLine.Contains(SearchWordText.Text) And SearchWordText.Text <> "" Then
 
                     If Not AndRadio.Checked Then
                         total += 1
@@ -1017,7 +1014,7 @@ Public Class MainMenu
         End Try
 
         boldAllFoundLetters(phrase, 0)
-        boldAllFoundLetters(SearchWordText.Text.ToString, 1)
+        boldAllFoundLetters(SearchWordText.Text, 1)
     End Sub
 
     ''' <summary>
@@ -1802,7 +1799,6 @@ Public Class MainMenu
     Function getSurahNumber(ByVal ayahText As String) As Integer
 
         Dim builtString As String = ""
-        Dim total As Integer = 0
         Dim c As Integer = 1
 
         While Not (ayahText.Substring(0, c).Contains("|"))
@@ -1810,8 +1806,7 @@ Public Class MainMenu
         End While
 
         builtString = ayahText.Substring(0, c - 1)
-        total = Integer.Parse(builtString)
-        Return total
+        Return Integer.Parse(builtString)
 
     End Function
 
@@ -1836,7 +1831,6 @@ Public Class MainMenu
     Function getAyahNumber(ByVal ayahText As String) As Integer
 
         Dim builtString As String = ""
-        Dim total As Integer = 0
         Dim firstIndex As Integer = 0
         Dim c As Integer = 1
 
@@ -1850,8 +1844,7 @@ Public Class MainMenu
         End While
 
         builtString = ayahText.Substring(firstIndex + 1, c - 1)
-        total = Integer.Parse(builtString)
-        Return total
+        Return Integer.Parse(builtString)
 
     End Function
 
@@ -1877,8 +1870,7 @@ Public Class MainMenu
             MsgBox("ERROR 7: " & ex.Message)
 
         End Try
-        Dim x As Integer = Integer.Parse(current)
-        Return x
+        Return Integer.Parse(current)
 
     End Function
 
@@ -1954,7 +1946,6 @@ Public Class MainMenu
             Return True
         End If
 
-        Dim loops As Integer = 1
         Dim wordLength As Integer
 
         Dim preAdd1 As String = ""
@@ -1963,7 +1954,6 @@ Public Class MainMenu
         Dim startReplacement As String = "ال"
         Dim startReplacement2 As String = "و"
 
-        Dim repeatatTimes As Integer = 0
         Dim indexPos As Integer = 0
 
         preAdd1 = startReplacement & word
@@ -1972,27 +1962,21 @@ Public Class MainMenu
         If (AllWords.Items.Contains(word) = True) Then
             indexPos = AllWords.Items.IndexOf(word)
 
-            repeatatTimes = AllUniqueWordRepititions(indexPos)
-            repeatatTimes += 1
-            AllUniqueWordRepititions(indexPos) = repeatatTimes
+            AllUniqueWordRepititions(indexPos) += 1
 
             Return True
 
         ElseIf (AllWords.Items.Contains(preAdd1) = True) Then
             indexPos = AllWords.Items.IndexOf(preAdd1)
 
-            repeatatTimes = AllUniqueWordRepititions(indexPos)
-            repeatatTimes += 1
-            AllUniqueWordRepititions(indexPos) = repeatatTimes
+            AllUniqueWordRepititions(indexPos) += 1
 
             Return True
 
         ElseIf (AllWords.Items.Contains(preAdd2) = True) Then
             indexPos = AllWords.Items.IndexOf(preAdd2)
 
-            repeatatTimes = AllUniqueWordRepititions(indexPos)
-            repeatatTimes += 1
-            AllUniqueWordRepititions(indexPos) = repeatatTimes
+            AllUniqueWordRepititions(indexPos) += 1
 
             Return True
         Else
@@ -2000,7 +1984,7 @@ Public Class MainMenu
 
             ' This means a length of at least 3, so stripping the two-letter prefix still leaves
             ' text.
-            If wordLength > loops + 1 Then
+            If wordLength > 2 Then
                 Dim currentPrefix As String = word.Substring(0, 2)
 
                 If currentPrefix = startReplacement Then
@@ -2008,9 +1992,7 @@ Public Class MainMenu
                     If (AllWords.Items.Contains(word.Substring(2, wordLength - 2)) = True) Then
                         indexPos = AllWords.Items.IndexOf(word.Substring(2, wordLength - 2))
 
-                        repeatatTimes = AllUniqueWordRepititions(indexPos)
-                        repeatatTimes += 1
-                        AllUniqueWordRepititions(indexPos) = repeatatTimes
+                        AllUniqueWordRepititions(indexPos) += 1
 
                         Return True
                     End If
@@ -2023,9 +2005,7 @@ Public Class MainMenu
                     If (AllWords.Items.Contains(word.Substring(1, wordLength - 1)) = True) Then
                         indexPos = AllWords.Items.IndexOf(word.Substring(1, wordLength - 1))
 
-                        repeatatTimes = AllUniqueWordRepititions(indexPos)
-                        repeatatTimes += 1
-                        AllUniqueWordRepititions(indexPos) = repeatatTimes
+                        AllUniqueWordRepititions(indexPos) += 1
 
                         Return True
                     End If
