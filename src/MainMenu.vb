@@ -597,7 +597,7 @@ Public Class MainMenu
     Function getSurahSearch(ByVal showResult As Boolean) As Boolean
 
         Dim currentLine As String = ""
-        Dim phrase, oldText As String
+        Dim phrase, translation As String
         Dim wordPhrase As String = ""
         phrase = ""
         Dim hasWord As Boolean = False
@@ -679,10 +679,10 @@ Public Class MainMenu
 
                         If showResult = True Then
                             If translateBox.Checked Then
-                                oldText = getTranslation(currentLine)
+                                translation = getTranslation(currentLine)
 
                                 If AndRadio.Checked Then
-                                    If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
+                                    If System.Text.RegularExpressions.Regex.IsMatch(translation, phrase) And phrase <> "" Then
                                         totalWordsFound += 1
                                         writeResult(currentLine)
                                     End If
@@ -734,7 +734,7 @@ Public Class MainMenu
     Function getTotalSearch(ByVal showResult As Boolean) As Integer
 
         Dim currentLine As String = ""
-        Dim phrase, oldText As String
+        Dim phrase, translation As String
         Dim wordPhrase As String = ""
         phrase = ""
         Dim hasWord As Boolean = False
@@ -803,10 +803,10 @@ Public Class MainMenu
 
                     If showResult = True Then
                         If translateBox.Checked Then
-                            oldText = getTranslation(currentLine)
+                            translation = getTranslation(currentLine)
 
                             If AndRadio.Checked Then
-                                If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
+                                If System.Text.RegularExpressions.Regex.IsMatch(translation, phrase) And phrase <> "" Then
                                     totalWordsFound += 1
                                     writeResult(currentLine)
                                 End If
@@ -896,8 +896,8 @@ Public Class MainMenu
 
                         If showResult = True Then
                             If translateBox.Checked Then
-                                Dim oldText As String = getTranslation(currentLine)
-                                If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
+                                Dim translation As String = getTranslation(currentLine)
+                                If System.Text.RegularExpressions.Regex.IsMatch(translation, phrase) And phrase <> "" Then
 
                                     total += 1
                                     writeResult(currentLine)
@@ -908,9 +908,9 @@ Public Class MainMenu
 
                         End If
                     Else
-                        Dim oldText As String = getTranslation(currentLine)
+                        Dim translation As String = getTranslation(currentLine)
 
-                        If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
+                        If System.Text.RegularExpressions.Regex.IsMatch(translation, phrase) And phrase <> "" Then
 
                             If (Not AndRadio.Checked) Then
                                 hasWord = True
@@ -979,8 +979,8 @@ Public Class MainMenu
 
                     If showResult = True Then
                         If translateBox.Checked Then
-                            Dim oldText As String = getTranslation(currentLine)
-                            If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
+                            Dim translation As String = getTranslation(currentLine)
+                            If System.Text.RegularExpressions.Regex.IsMatch(translation, phrase) And phrase <> "" Then
 
                                 total += 1
                                 writeResult(currentLine)
@@ -991,9 +991,9 @@ Public Class MainMenu
 
                     End If
                 Else
-                    Dim oldText As String = getTranslation(currentLine)
+                    Dim translation As String = getTranslation(currentLine)
 
-                    If System.Text.RegularExpressions.Regex.IsMatch(oldText, phrase) And phrase <> "" Then
+                    If System.Text.RegularExpressions.Regex.IsMatch(translation, phrase) And phrase <> "" Then
 
                         If (Not AndRadio.Checked) Then
                             hasWord = True
