@@ -1561,7 +1561,6 @@ Public Class MainMenu
 
     End Sub
 
-    'Advanced Two
     Sub findNumberOfWordsAndLettersForAllVerses()
 
         Dim sr As New StreamReader(dataFileLocation)
@@ -2232,7 +2231,7 @@ Public Class MainMenu
 
 #End Region
 
-#Region "SQL"
+#Region "Translation"
 
     ''' <summary>
     ''' Finds the first line of the translation file that contains this verse's "surah|ayah|" key
